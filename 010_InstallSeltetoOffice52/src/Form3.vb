@@ -1,0 +1,278 @@
+Imports System.Net
+Imports System
+Imports System.IO
+Imports Microsoft.Win32
+Imports IWshRuntimeLibrary
+
+
+Public Class Form3
+    Private Sub ProgressBar1_Click(sender As Object, e As EventArgs)
+
+    End Sub
+
+    Private Sub Form3_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        ' Every close request is cancelled, with no exceptions, so this form never closes itself.
+        ' The end of Timer1_Tick hides it instead.
+        e.Cancel = True
+        MsgBox("Sorry, the form can't be closed during the installation.")
+    End Sub
+
+    Sub New()
+        InitializeComponent()
+        ' Starting the timer here delays the install by one Interval (1000 ms), so the form is
+        ' shown before the work begins. Tick runs on the UI thread, so the form does not respond
+        ' until the handler returns.
+        Timer1.Start()
+    End Sub
+
+    Dim cilent As New WebClient
+    Dim cilent1 As New WebClient
+    Dim cilent2 As New WebClient
+    Dim cilent3 As New WebClient
+    Dim cilent4 As New WebClient
+    Dim cilent5 As New WebClient
+    Dim cilent6 As New WebClient
+    Dim cilent7 As New WebClient
+    Dim cilent8 As New WebClient
+    Dim cilent9 As New WebClient
+    Dim cilent10 As New WebClient
+    Dim dim1 As String
+    Dim PF As String = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        ' Stop the timer before doing anything else so the install runs exactly once. Left
+        ' running, it would tick again after this handler returns and repeat every step.
+        Timer1.Stop()
+
+
+        ' CreateDirectory does nothing if the folder already exists, and WriteAllBytes replaces
+        ' existing files, so running the install again overwrites the previous copy. Windows
+        ' accepts the forward slashes in these paths.
+        System.IO.Directory.CreateDirectory(PF + "/Selteto Office")
+        File.WriteAllBytes(PF + "/Selteto Office/BOOKMARKS.exe", My.Resources.Selteto_Bookmarks)
+        File.WriteAllBytes(PF + "/Selteto Office/CALENDAR.exe", My.Resources.Selteto_Calendar)
+        File.WriteAllBytes(PF + "/Selteto Office/CALENDARSTARTUP.exe", My.Resources.Selteto_Calendar_StartupMode)
+        File.WriteAllBytes(PF + "/Selteto Office/PV.exe", My.Resources.Selteto_Photo_Viewer)
+        File.WriteAllBytes(PF + "/Selteto Office/REMINDER.exe", My.Resources.Selteto_Reminder)
+        File.WriteAllBytes(PF + "/Selteto Office/TIMETABLE.exe", My.Resources.Selteto_Timetable)
+        File.WriteAllBytes(PF + "/Selteto Office/TIMETABLESTARTUP.exe", My.Resources.Selteto_Timetable_StartupMode)
+        File.WriteAllBytes(PF + "/Selteto Office/WORD.exe", My.Resources.Selteto_Word)
+        File.WriteAllBytes(PF + "/Selteto Office/UPDATER.exe", My.Resources.CyriTo)
+
+        File.WriteAllBytes(PF + "/Selteto Office/AppLimit.CloudComputing.SharpBox.dll", My.Resources.AppLimit_CloudComputing_SharpBox)
+        File.WriteAllBytes(PF + "/Selteto Office/AppLimit.CloudComputing.SharpBox.ExperimentalProvider.dll", My.Resources.AppLimit_CloudComputing_SharpBox_ExperimentalProvider)
+        File.WriteAllBytes(PF + "/Selteto Office/AppLimit.CloudComputing.SharpBox.MockProvider.dll", My.Resources.AppLimit_CloudComputing_SharpBox_MockProvider)
+        File.WriteAllBytes(PF + "/Selteto Office/Newtonsoft.Json.Net40.dll", My.Resources.Newtonsoft_Json_Net40)
+
+
+        Dim icon As System.Drawing.Icon = My.Resources.office
+        ' FileMode.Create truncates an existing office.ico, so a reinstall never leaves stale icon
+        ' bytes behind.
+        Dim fs As New System.IO.FileStream(PF + "/Selteto Office/office.ico", IO.FileMode.Create)
+        icon.Save(fs)
+        fs.Close()
+
+        File.WriteAllBytes(PF + "/Selteto Office/UNINSTALL.exe", My.Resources.Uninstall_Selteto_Office)
+
+        Try
+            ' DeleteSubKey throws when the key is missing or cannot be removed. The empty Catch
+            ' lets a first install, with no earlier uninstall entry, carry on.
+            Registry.LocalMachine.DeleteSubKey("Software\Microsoft\Windows\CurrentVersion\Uninstall\Selteto Office")
+        Catch ex As Exception
+
+        End Try
+
+
+        Dim psi As ProcessStartInfo = New ProcessStartInfo
+        psi.UseShellExecute = True
+        ' The script goes into the user's AppData folder and is started with the "runas" verb,
+        ' which raises an elevation prompt. Process.Start does not wait, so the script may still
+        ' be running while the shortcuts below are written. If the user declines the prompt,
+        ' Process.Start throws and none of the later steps run.
+        IO.File.WriteAllText(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData + "/CONTROLPANEL.cmd", My.Resources.controlpanel)
+        psi.FileName = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData + "/CONTROLPANEL.cmd"
+        psi.WorkingDirectory = ""
+        psi.Verb = "runas"
+        System.Diagnostics.Process.Start(psi)
+
+        Dim wsh As IWshRuntimeLibrary.WshShell = New IWshRuntimeLibrary.WshShell
+        Dim shortcut As IWshRuntimeLibrary.IWshShortcut
+        Dim wsh1 As IWshRuntimeLibrary.WshShell = New IWshRuntimeLibrary.WshShell
+        ' Shortcut Save needs the folder to exist, so it is created before the first Start menu
+        ' shortcut.
+        IO.Directory.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office")
+        shortcut = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office\Selteto Bookmarks.lnk")
+        shortcut.TargetPath = PF + "\Selteto Office\BOOKMARKS.exe"
+        ' ",0" selects the first icon resource in the executable.
+        shortcut.IconLocation = PF + "\Selteto Office\BOOKMARKS.exe,0"
+        shortcut.Description = "Launch Selteto Bookmarks"
+        shortcut.Save()
+        Dim shortcut22 As IWshRuntimeLibrary.IWshShortcut
+        shortcut22 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office\Selteto Photo Viewer.lnk")
+        shortcut22.TargetPath = PF + "\Selteto Office\PV.exe"
+        shortcut22.IconLocation = PF + "\Selteto Office\PV.exe,0"
+        shortcut22.Description = "Launch Selteto Photo Viewer"
+        shortcut22.Save()
+        Dim shortcut2 As IWshRuntimeLibrary.IWshShortcut
+        shortcut2 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office\Selteto Reminder.lnk")
+        shortcut2.TargetPath = PF + "\Selteto Office\REMINDER.exe"
+        shortcut2.IconLocation = PF + "\Selteto Office\REMINDER.exe,0"
+        shortcut2.Description = "Launch Selteto Reminder"
+        shortcut2.Save()
+        Dim shortcut3 As IWshRuntimeLibrary.IWshShortcut
+        shortcut3 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office\Selteto Timetable.lnk")
+        shortcut3.TargetPath = PF + "\Selteto Office\TIMETABLE.exe"
+        shortcut3.IconLocation = PF + "\Selteto Office\TIMETABLE.exe,0"
+        shortcut3.Description = "Launch Selteto Timetable"
+        shortcut3.Save()
+        Dim shortcut4 As IWshRuntimeLibrary.IWshShortcut
+        shortcut4 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office\Selteto Word.lnk")
+        ' Windows paths are not case-sensitive, so Word.exe resolves to the WORD.exe written
+        ' above.
+        shortcut4.TargetPath = PF + "\Selteto Office\Word.exe"
+        shortcut4.IconLocation = PF + "\Selteto Office\Word.exe,0"
+        shortcut4.Description = "Launch Selteto Word"
+        shortcut4.Save()
+        Dim shortcut5 As IWshRuntimeLibrary.IWshShortcut
+        shortcut5 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office\Selteto Calendar.lnk")
+        shortcut5.TargetPath = PF + "\Selteto Office\CALENDAR.exe"
+        shortcut5.IconLocation = PF + "\Selteto Office\CALENDAR.exe,0"
+        shortcut5.Description = "Launch Selteto Calendar"
+        shortcut5.Save()
+        Dim shortcut6 As IWshRuntimeLibrary.IWshShortcut
+        shortcut6 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office\Uninstall Selteto Office.lnk")
+        shortcut6.TargetPath = PF + "\Selteto Office\UNINSTALL.exe"
+        shortcut6.IconLocation = PF + "\Selteto Office\UNINSTALL.exe,0"
+        shortcut6.Description = "Uninstall Selteto Office"
+        shortcut6.Save()
+        ' Each desktop shortcut is created only when its installinfo flag is True. The Start menu
+        ' shortcuts above are always created.
+        If installinfo.bookmarkdesktop = True Then
+            Dim shortcut9 As IWshRuntimeLibrary.IWshShortcut
+            shortcut9 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Desktop + "\Selteto Bookmarks.lnk")
+            shortcut9.TargetPath = PF + "\Selteto Office\BOOKMARKS.exe"
+            shortcut9.IconLocation = PF + "\Selteto Office\BOOKMARKS.exe,0"
+            shortcut9.Description = "Launch Selteto Bookmarks"
+            shortcut9.Save()
+        End If
+        If installinfo.photoviewerdesktop = True Then
+            Dim shortcut7 As IWshRuntimeLibrary.IWshShortcut
+            shortcut7 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Desktop + "\Selteto Photo Viewer.lnk")
+            shortcut7.TargetPath = PF + "\Selteto Office\PV.exe"
+            shortcut7.IconLocation = PF + "\Selteto Office\PV.exe,0"
+            shortcut7.Description = "Launch Selteto Photo Viewer"
+            shortcut7.Save()
+        End If
+        If installinfo.reminderdesktop = True Then
+            Dim shortcut8 As IWshRuntimeLibrary.IWshShortcut
+            shortcut8 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Desktop + "\Selteto Reminder.lnk")
+            shortcut8.TargetPath = PF + "\Selteto Office\REMINDER.exe"
+            shortcut8.IconLocation = PF + "\Selteto Office\REMINDER.exe,0"
+            shortcut8.Description = "Launch Selteto Reminder"
+            shortcut8.Save()
+        End If
+        If installinfo.timetabledesktop = True Then
+            Dim shortcut10 As IWshRuntimeLibrary.IWshShortcut
+            shortcut10 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Desktop + "\Selteto Timetable.lnk")
+            shortcut10.TargetPath = PF + "\Selteto Office\TIMETABLE.exe"
+            shortcut10.IconLocation = PF + "\Selteto Office\TIMETABLE.exe,0"
+            shortcut10.Description = "Launch Selteto Timetable"
+            shortcut10.Save()
+        End If
+        If installinfo.worddesktop = True Then
+            Dim shortcut11 As IWshRuntimeLibrary.IWshShortcut
+            shortcut11 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Desktop + "\Selteto Word.lnk")
+            shortcut11.TargetPath = PF + "\Selteto Office\Word.exe"
+            shortcut11.IconLocation = PF + "\Selteto Office\Word.exe,0"
+            shortcut11.Description = "Launch Selteto Word"
+            shortcut11.Save()
+        End If
+        If installinfo.calendardesktop = True Then
+            Dim shortcut12 As IWshRuntimeLibrary.IWshShortcut
+            shortcut12 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Desktop + "\Selteto Calendar.lnk")
+            shortcut12.TargetPath = PF + "\Selteto Office\CALENDAR.exe"
+            shortcut12.IconLocation = PF + "\Selteto Office\CALENDAR.exe,0"
+            shortcut12.Description = "Launch Selteto Calendar"
+            shortcut12.Save()
+        End If
+        ' .rtf and .txt both map to the "Rich Text File" ProgID, so both open through the same
+        ' command key. The second SetValue writes the same value again. "%l" passes the file's
+        ' long path, quoted so paths with spaces arrive as one argument.
+        If installinfo.wordassoc = True Then
+            My.Computer.Registry.ClassesRoot.CreateSubKey(".rtf").SetValue("", "Rich Text File", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("Rich Text File\shell\open\command").SetValue("", PF + "\Selteto Office\Word.exe ""%l"" ", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey(".txt").SetValue("", "Rich Text File", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("Rich Text File\shell\open\command").SetValue("", PF + "\Selteto Office\Word.exe ""%l"" ", Microsoft.Win32.RegistryValueKind.String)
+        End If
+        If installinfo.photoviewerassoc = True Then
+            ' Each extension's default value names a ProgID. That ProgID's shell\open\command then
+            ' starts PV.exe with the file path.
+            My.Computer.Registry.ClassesRoot.CreateSubKey(".jpg").SetValue("", "JPG Image File", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("JPG Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe ""%l"" ", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey(".jpe").SetValue("", "JPG Image File", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("JPE Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe ""%l"" ", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey(".jpeg").SetValue("", "JPG Image File", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("JPEG Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe ""%l"" ", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey(".png").SetValue("", "PNG Image File", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("PNG Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe ""%l"" ", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey(".gif").SetValue("", "GIF Image File", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("GIF Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe ""%l"" ", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey(".tif").SetValue("", "TIF Image File", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("TIF Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe ""%l"" ", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey(".tiff").SetValue("", "TIFF Image File", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("TIFF Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe ""%l"" ", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey(".svg").SetValue("", "GIF Image File", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("SVG Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe ""%l"" ", Microsoft.Win32.RegistryValueKind.String)
+        End If
+        ' Startup shortcuts live in the Startup folder under the user's Start menu Programs
+        ' folder, so they run at that user's logon.
+        If installinfo.calendarstartup = True Then
+            Dim shortcut13 As IWshRuntimeLibrary.IWshShortcut
+            shortcut13 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Startup\Selteto Calendar.lnk")
+            shortcut13.TargetPath = PF + "\Selteto Office\CALENDARSTARTUP.exe"
+            ' The calendar startup entry runs CALENDARSTARTUP.exe but borrows the icon from
+            ' CALENDAR.exe.
+            shortcut13.IconLocation = PF + "\Selteto Office\CALENDAR.exe,0"
+            shortcut13.Save()
+        End If
+        If installinfo.bookmarkstartup = True Then
+            Dim shortcut14 As IWshRuntimeLibrary.IWshShortcut
+            shortcut14 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Startup\Selteto Bookmarks.lnk")
+            shortcut14.TargetPath = PF + "\Selteto Office\BOOKMARKS.exe"
+            shortcut14.IconLocation = PF + "\Selteto Office\BOOKMARKS.exe,0"
+            ' Bookmarks and Reminder use their normal executables in startup mode, told apart only
+            ' by these argument strings. Each string must match exactly what its app checks for.
+            shortcut14.Arguments = "startup=true"
+            shortcut14.Save()
+        End If
+        If installinfo.timetablestartup = True Then
+            Dim shortcut15 As IWshRuntimeLibrary.IWshShortcut
+            shortcut15 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Startup\Selteto Timetable.lnk")
+            shortcut15.TargetPath = PF + "\Selteto Office\TIMETABLESTARTUP.exe"
+            shortcut15.IconLocation = PF + "\Selteto Office\TIMETABLESTARTUP.exe,0"
+            shortcut15.Save()
+        End If
+        If installinfo.reminderstartup = True Then
+            Dim shortcut16 As IWshRuntimeLibrary.IWshShortcut
+            shortcut16 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Startup\Selteto Reminder.lnk")
+            shortcut16.TargetPath = PF + "\Selteto Office\REMINDER.exe"
+            shortcut16.IconLocation = PF + "\Selteto Office\REMINDER.exe,0"
+            shortcut16.Arguments = "Startup"
+            shortcut16.Save()
+        End If
+        ' The updater startup shortcut is always created, whatever the user chose.
+        Dim shortcut17 As IWshRuntimeLibrary.IWshShortcut
+        shortcut17 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Startup\CyriTo.lnk")
+        shortcut17.TargetPath = PF + "\Selteto Office\UPDATER.exe"
+        shortcut17.IconLocation = PF + "\Selteto Office\UPDATER.exe,0"
+        shortcut17.Save()
+        ' The form is made invisible and dropped from the taskbar rather than closed, because
+        ' FormClosing cancels any close. It stays alive while Form4 takes over.
+        Me.Opacity = 0
+        Me.ShowInTaskbar = False
+        ' Form4 is the finish step. It is shown only after every file, registry value and shortcut
+        ' above has been written.
+        Form4.Show()
+    End Sub
+
+
+End Class

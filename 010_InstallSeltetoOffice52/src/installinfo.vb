@@ -1,0 +1,43 @@
+''' <summary>
+''' Shared fields hold one set of choices for the whole process, and every flag starts False.
+''' </summary>
+Public Class installinfo
+    ''' <summary>
+    ''' This field has no initializer, but a Boolean still starts False like the others.
+    ''' </summary>
+    Public Shared bookmark As Boolean
+    Public Shared bookmarkdesktop As Boolean = False
+    Public Shared bookmarkstartup As Boolean = False
+    Public Shared bookmarktaskbar As Boolean = False
+
+    Public Shared timetable As Boolean = False
+    Public Shared timetabledesktop As Boolean = False
+    Public Shared timetablestartup As Boolean = False
+    Public Shared timetabletaskbar As Boolean = False
+
+    Public Shared reminder As Boolean = False
+    Public Shared reminderdesktop As Boolean = False
+    Public Shared reminderstartup As Boolean = False
+    Public Shared remindertaskbar As Boolean = False
+
+    Public Shared calendar As Boolean = False
+    Public Shared calendardesktop As Boolean = False
+    Public Shared calendarstartup As Boolean = False
+    Public Shared calendartaskbar As Boolean = False
+
+    Public Shared word As Boolean = False
+    Public Shared worddesktop As Boolean = False
+    ''' <summary>
+    ''' The word processor and photo viewer have a file-association flag where the other tools have
+    ''' a startup flag.
+    ''' </summary>
+    Public Shared wordassoc As Boolean = False
+    Public Shared wordtaskbar As Boolean = False
+
+    Public Shared photoviewer As Boolean = False
+    Public Shared photoviewerdesktop As Boolean = False
+    Public Shared photoviewerassoc As Boolean = False
+    Public Shared photoviewertaskbar As Boolean = False
+
+
+End Class
