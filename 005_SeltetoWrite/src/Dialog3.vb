@@ -1,0 +1,11 @@
+''' <summary>
+''' Tells how to get the address of an image to paste into the download dialog.
+''' </summary>
+Public Class Dialog3
+
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.Close()
+    End Sub
+
+End Class

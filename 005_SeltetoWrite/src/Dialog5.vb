@@ -1,0 +1,11 @@
+''' <summary>
+''' Shows the picture that Dialog12 downloaded and hands over in PictureBox1.
+''' </summary>
+Public Class Dialog5
+
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.Close()
+    End Sub
+
+End Class
