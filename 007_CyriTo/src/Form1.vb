@@ -18,7 +18,7 @@ Public Class Form1
         Catch ex As Exception
             Try
                 Dim sFileURL As String =
-        "https://updates.example/version.txt"
+        My.Settings.UpdateServer & "version.txt"
                 Dim cilent As New WebClient()
                 AddHandler cilent.DownloadFileCompleted, New System.ComponentModel.AsyncCompletedEventHandler(AddressOf _
     DownloadFileCallback)
@@ -37,7 +37,7 @@ Public Class Form1
         v = File.ReadAllText(Application.UserAppDataPath & "\updateversion")
 
         Dim sFileURL As String =
-    "https://updates.example/changelog.txt"
+    My.Settings.UpdateServer & "changelog.txt"
         Dim client As New WebClient()
         AddHandler client.DownloadFileCompleted, New System.ComponentModel.AsyncCompletedEventHandler(AddressOf _
 DownloadFileCallback1)
@@ -62,7 +62,7 @@ DownloadFileCallback1)
         Else
 
             Dim sFileURL As String =
-    "https://updates.example/downloadlink.txt"
+    My.Settings.UpdateServer & "downloadlink.txt"
             Dim client As New WebClient()
             AddHandler client.DownloadFileCompleted, New System.ComponentModel.AsyncCompletedEventHandler(AddressOf _
 DownloadFileCallback2)
