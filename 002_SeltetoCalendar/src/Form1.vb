@@ -171,7 +171,7 @@ Public Class Form1
     Public Sub new1()
         ' Clear all bolded dates first so a day whose file was just deleted stops showing bold.
         ' The scan below then rebuilds the list from the files that remain.
-        MonthCalendar1.BoldedDates = Nothing
+        MonthCalendar1.RemoveAllBoldedDates()
         range = MonthCalendar1.SelectionRange.Start.Date.Day.ToString + "." + MonthCalendar1.SelectionRange.Start.Date.Month.ToString + "." + MonthCalendar1.SelectionRange.Start.Date.Year.ToString
         Label1.Text = "Events/reminders at: " + range
 
