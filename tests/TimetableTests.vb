@@ -80,7 +80,7 @@ Public Class TimetableTests
         Assert.That(printed.IndexOf("Maths at 9"), [Is].GreaterThan(printed.IndexOf("Monday:")))
         Assert.That(printed, Does.EndWith("Printed by Selteto Timetable 2.0. By Harbor Lane Apps 2014." & vbLf))
         Assert.That(WaitFor(Function() IO.File.Exists(Home & "/cmd.exe.log")), "stubs/bin must be on PATH (see README)")
-        Assert.That(IO.File.ReadAllText(Home & "/cmd.exe.log"), Does.Contain("write.exe /p """ & printfile & """"))
+        Assert.That(IO.File.ReadAllText(Home & "/cmd.exe.log"), Does.Contain("write.exe /p " & printfile))
     End Sub
 
     ''' <summary>
