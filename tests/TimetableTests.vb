@@ -110,6 +110,9 @@ Public Class TimetableTests
         Dim today = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/Selteto Software/Selteto Timetable/2.0.0.0/" & DayNames.GetDayName(Date.Today.DayOfWeek) & ".rtf"
         Assert.That(IO.File.ReadAllText(today), Does.StartWith("{\rtf1\ansi\ansicpg1255\deff0\deflang1037"))
         Assert.That(s.RichTextBox1.Text, Does.Contain("When"))
+        For Each day As DayOfWeek In [Enum].GetValues(GetType(DayOfWeek))
+            Assert.That(IO.File.Exists(IO.Path.GetDirectoryName(today) & "/" & DayNames.GetDayName(day) & ".rtf"), day.ToString())
+        Next
     End Sub
 
     <Test>

@@ -62,7 +62,7 @@ Public Class Form1
         Catch ex As Exception
             Try
                 For Each str In arr
-                    IO.File.WriteAllText(fpath & "\Selteto Software\Selteto Timetable\2.0.0.0\" & dayName & ".rtf", basiccnt)
+                    IO.File.WriteAllText(fpath & "\Selteto Software\Selteto Timetable\2.0.0.0\" & str & ".rtf", basiccnt)
                 Next
             Catch ex2 As Exception
                 ' Reached when the write fails, so the parent folders are created before writing
@@ -71,7 +71,7 @@ Public Class Form1
                 IO.Directory.CreateDirectory(fpath & "\Selteto Software\Selteto Timetable")
                 IO.Directory.CreateDirectory(fpath & "\Selteto Software\Selteto Timetable\2.0.0.0")
                 For Each str In arr
-                    IO.File.WriteAllText(fpath & "\Selteto Software\Selteto Timetable\2.0.0.0\" & dayName & ".rtf", basiccnt)
+                    IO.File.WriteAllText(fpath & "\Selteto Software\Selteto Timetable\2.0.0.0\" & str & ".rtf", basiccnt)
                 Next
             End Try
             ' Re-read after writing. A failure here is not caught and escapes the constructor.
