@@ -50,6 +50,13 @@ Public Class InstallerTests
             Assert.That(IO.File.ReadAllBytes(pf & "/Selteto Office/BOOKMARKS.exe"), [Is].EqualTo(IO.File.ReadAllBytes(GetType(Selteto_Bookmarks.Form1).Assembly.Location)))
             Using icon As New Icon(pf & "/Selteto Office/office.ico")
             End Using
+            ' An installed program starts from the install folder, with only what the installer put there.
+            Dim bookmarks = Process.Start("mono", """" & pf & "/Selteto Office/BOOKMARKS.exe""")
+            Try
+                Assert.That(bookmarks.WaitForExit(5000), [Is].False, "the installed BOOKMARKS.exe ended")
+            Finally
+                If Not bookmarks.HasExited Then bookmarks.Kill()
+            End Try
             Assert.That(IO.File.ReadAllText(Data & "/CONTROLPANEL.cmd"), Does.Contain("UNINSTALL.exe"))
             Assert.That(IO.Directory.GetFiles(dirs.Programs & "/Selteto Office").Length, [Is].EqualTo(7))
             Assert.That(IO.File.ReadAllLines(dirs.Programs & "/Selteto Office/Selteto Word.lnk"), Does.Contain("TargetPath=" & pf & "\Selteto Office\Word.exe"))
