@@ -46,6 +46,13 @@ Public Class BookmarksTests
         stage2.Button20.PerformClick()
         Assert.That(IO.File.ReadAllText(Data & "/News.bookmark"), [Is].EqualTo("http://example.com/news"))
         Assert.That(Listed(Forms.Form1).Keys, [Is].EquivalentTo({"News"}))
+        ' A title that no file name can hold as it is.
+        Forms.Form1.Button20.PerformClick()
+        Forms.Form2.name1.Text = "http://example.com/faq"
+        Forms.Form2.Button20.PerformClick()
+        Forms.Form4.name1.Text = "Q/A"
+        Forms.Form4.Button20.PerformClick()
+        Assert.That(IO.File.ReadAllText(Data & "/Q_A.bookmark"), [Is].EqualTo("http://example.com/faq"))
     End Sub
 
     <Test>

@@ -7,11 +7,11 @@ Public Class Form4
 
     Private Sub Button20_Click(sender As Object, e As EventArgs) Handles Button20.Click
         ' Empty or placeholder text saves nothing; the list is still refreshed and the form
-        ' closed.
+        ' closed. A character that a file name cannot hold is saved as "_".
         If name1.Text = "" Or name1.Text = "Click here to write the bookmark title." Then
 
         Else
-            IO.File.WriteAllText(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "/" & name1.Text & ".bookmark", path)
+            IO.File.WriteAllText(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "/" & String.Join("_", name1.Text.Split(IO.Path.GetInvalidFileNameChars())) & ".bookmark", path)
         End If
         Form1.New1()
         Me.Close()
