@@ -26,6 +26,8 @@ Public Class CalendarTests
     <Test>
     Public Sub Picking_a_date_shows_its_notes_or_the_blank_page_and_days_with_notes_are_bold()
         WriteDay("05.03.2024", "Dentist at 10")
+        ' A file whose name is no date marks no day.
+        IO.File.WriteAllText(Data & "/BCALENDAR/desktop.ini", "")
         Dim cal = Forms.Form1
         cal.Show()
         Assert.That(cal.MonthCalendar1.BoldedDates, [Is].EquivalentTo({#3/5/2024#}))
@@ -69,6 +71,7 @@ Public Class CalendarTests
         Dim cal = Forms.Form1
         cal.Show()
         cal.MonthCalendar1.SetDate(#3/5/2024#)
+        IO.File.WriteAllText(Data & "/BCALENDAR/desktop.ini", "")
         Answer()
         cal.Button1.PerformClick()
         Assert.That(IO.File.Exists(Data & "/BCALENDAR/05.03.2024.rtf"), [Is].False)

@@ -93,9 +93,10 @@ Public Class Form1
 
             For Each _file As IO.FileInfo In _archive.GetFiles()
                 Dim name As String = _file.Name
-                ' Every file in the folder must be named dd.mm.yyyy followed by anything. For
-                ' example "05.03.2024.rtf" gives day "05", month "03" and year "2024". Any name
-                ' shorter than 10 characters or not in that shape throws here.
+                ' Only a file named dd.mm.yyyy followed by anything marks a day. For example
+                ' "05.03.2024.rtf" gives day "05", month "03" and year "2024". Any other file is
+                ' passed over.
+                If Not Date.TryParseExact(Strings.Left(name, 10), "dd.MM.yyyy", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, Nothing) Then Continue For
                 Dim datex As String = name.Substring(0, 10)
                 Dim yearvar As String = datex.Substring(6)
                 Dim monthvar As String = datex.Substring(3, 2)
@@ -121,6 +122,7 @@ Public Class Form1
 
             For Each _file As IO.FileInfo In _archive.GetFiles()
                 Dim name As String = _file.Name
+                If Not Date.TryParseExact(Strings.Left(name, 10), "dd.MM.yyyy", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, Nothing) Then Continue For
                 Dim datex As String = name.Substring(0, 10)
                 Dim yearvar As String = datex.Substring(6)
                 Dim monthvar As String = datex.Substring(3, 2)
@@ -145,9 +147,9 @@ Public Class Form1
         Dim SB As New System.Text.StringBuilder
 
         For i As Integer = 1 To 8
-            ' The upper bound of Random.Next is exclusive, so only indices 0 to 23 are picked,
-            ' which are the first 24 letters.
-            Dim Idx As Integer = R.Next(0, 24)
+            ' The upper bound of Random.Next is exclusive, so indices 0 to 25 cover all 26
+            ' letters.
+            Dim Idx As Integer = R.Next(0, 26)
             SB.Append(S.Substring(Idx, 1))
         Next
         Return SB.ToString
@@ -193,6 +195,7 @@ Public Class Form1
 
             For Each _file As IO.FileInfo In _archive.GetFiles()
                 Dim name As String = _file.Name
+                If Not Date.TryParseExact(Strings.Left(name, 10), "dd.MM.yyyy", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, Nothing) Then Continue For
                 Dim datex As String = name.Substring(0, 10)
                 Dim yearvar As String = datex.Substring(6)
                 Dim monthvar As String = datex.Substring(3, 2)
@@ -214,6 +217,7 @@ Public Class Form1
 
             For Each _file As IO.FileInfo In _archive.GetFiles()
                 Dim name As String = _file.Name
+                If Not Date.TryParseExact(Strings.Left(name, 10), "dd.MM.yyyy", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, Nothing) Then Continue For
                 Dim datex As String = name.Substring(0, 10)
                 Dim yearvar As String = datex.Substring(6)
                 Dim monthvar As String = datex.Substring(3, 2)
