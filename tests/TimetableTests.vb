@@ -36,6 +36,14 @@ Public Class TimetableTests
         Next
         Assert.That(t.RichTextBox1.Text, Does.Contain("When"))
         Assert.That(DayButtons(t)(Date.Today.DayOfWeek).ForeColor, [Is].EqualTo(SystemColors.InactiveCaptionText))
+        ' With today's file gone, only today gets the template again.
+        Dim other = DayFile(CType((Date.Today.DayOfWeek + 1) Mod 7, DayOfWeek))
+        IO.File.WriteAllText(other, Rtf("Maths at 9"))
+        IO.File.Delete(DayFile(Date.Today.DayOfWeek))
+        Using again As New Timetable.Form1
+            Assert.That(again.RichTextBox1.Text, Does.Contain("When"))
+        End Using
+        Assert.That(TextOf(other), Does.Contain("Maths at 9"))
     End Sub
 
     <Test>

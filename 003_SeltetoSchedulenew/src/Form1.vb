@@ -41,13 +41,15 @@ Public Class Form1
         arr.Add(thisCulture.DateTimeFormat.GetDayName(DayOfWeek.Saturday))
 
         Try
-            ' If today's file cannot be read for any reason, the catch rewrites all seven files
-            ' with the blank template, not only the missing one.
+            ' If today's file cannot be read for any reason, the catch writes the blank template
+            ' to it and to each day that has no file yet; the other days keep their timetables.
             RichTextBox1.Rtf = System.IO.File.ReadAllText(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\" + dayName + ".rtf")
         Catch ex As Exception
             For Each str In arr
-                System.IO.File.WriteAllText(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData _
-                                            & "\" + str + ".rtf", basiccnt)
+                If str = dayName Or Not System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\" + str + ".rtf") Then
+                    System.IO.File.WriteAllText(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData _
+                                                & "\" + str + ".rtf", basiccnt)
+                End If
             Next
             ' A failure here is not caught and propagates out of the constructor.
             RichTextBox1.Rtf = System.IO.File.ReadAllText(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\" + dayName + ".rtf")
