@@ -121,6 +121,14 @@ Public Class TimetableTests
         For Each day As DayOfWeek In [Enum].GetValues(GetType(DayOfWeek))
             Assert.That(IO.File.Exists(IO.Path.GetDirectoryName(today) & "/" & DayNames.GetDayName(day) & ".rtf"), day.ToString())
         Next
+        Assert.That(s.Timer1.Enabled, "a blank day closes by itself")
+        ' With today's file gone, only today gets the template again.
+        Dim other = IO.Path.GetDirectoryName(today) & "/" & DayNames.GetDayName(CType((Date.Today.DayOfWeek + 1) Mod 7, DayOfWeek)) & ".rtf"
+        IO.File.WriteAllText(other, Rtf("Maths at 9"))
+        IO.File.Delete(today)
+        s = New StartupMode.Form1
+        Assert.That(TextOf(other), Does.Contain("Maths at 9"))
+        Assert.That(IO.File.Exists(today))
     End Sub
 
     <Test>

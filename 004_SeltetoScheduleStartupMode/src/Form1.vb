@@ -57,12 +57,12 @@ Public Class Form1
 
         Try
             ' Any read failure, including a missing file or folder, falls through to writing the
-            ' template.
+            ' template to today and to each day that has no file yet.
             RichTextBox1.Rtf = IO.File.ReadAllText(fpath & "\Selteto Software\Selteto Timetable\2.0.0.0\" & dayName & ".rtf")
         Catch ex As Exception
             Try
                 For Each str In arr
-                    IO.File.WriteAllText(fpath & "\Selteto Software\Selteto Timetable\2.0.0.0\" & str & ".rtf", basiccnt)
+                    If str = dayName Or Not IO.File.Exists(fpath & "\Selteto Software\Selteto Timetable\2.0.0.0\" & str & ".rtf") Then IO.File.WriteAllText(fpath & "\Selteto Software\Selteto Timetable\2.0.0.0\" & str & ".rtf", basiccnt)
                 Next
             Catch ex2 As Exception
                 ' Reached when the write fails, so the parent folders are created before writing
@@ -71,14 +71,15 @@ Public Class Form1
                 IO.Directory.CreateDirectory(fpath & "\Selteto Software\Selteto Timetable")
                 IO.Directory.CreateDirectory(fpath & "\Selteto Software\Selteto Timetable\2.0.0.0")
                 For Each str In arr
-                    IO.File.WriteAllText(fpath & "\Selteto Software\Selteto Timetable\2.0.0.0\" & str & ".rtf", basiccnt)
+                    If str = dayName Or Not IO.File.Exists(fpath & "\Selteto Software\Selteto Timetable\2.0.0.0\" & str & ".rtf") Then IO.File.WriteAllText(fpath & "\Selteto Software\Selteto Timetable\2.0.0.0\" & str & ".rtf", basiccnt)
                 Next
             End Try
             ' Re-read after writing. A failure here is not caught and escapes the constructor.
             RichTextBox1.Rtf = IO.File.ReadAllText(fpath & "\Selteto Software\Selteto Timetable\2.0.0.0\" & dayName & ".rtf")
         End Try
-        ' This is an exact string comparison against the template.
-        If RichTextBox1.Rtf = basiccnt Then
+        ' The control writes its own RTF for what it loads, so the template is compared in the
+        ' form the control gives it.
+        If RichTextBox1.Rtf = (New RichTextBox With {.Font = RichTextBox1.Font, .Rtf = basiccnt}).Rtf Then
             ' Timer1 ticks after 200 ms and closes the form.
             Timer1.Start()
         Else
