@@ -41,6 +41,10 @@ Public Class UninstallTests
             Assert.That(removing.Label1.Text, [Is].EqualTo("The uninstallation was completed."))
             removing.Button1.PerformClick()
             Assert.That(first.IsDisposed)
+            ' A second run finds the Start menu folder and the key gone and still completes.
+            Dim again As New Uninstaller.Form2
+            again.Show()
+            Assert.That(WaitFor(Function() again.Button1.Enabled))
         Finally
             IO.Directory.Delete(office, True)
             Microsoft.Win32.Registry.LocalMachine.DeleteSubKey(Key, False)

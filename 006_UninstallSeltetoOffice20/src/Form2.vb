@@ -101,10 +101,12 @@ Public Class Form2
             File.Delete(My.Computer.FileSystem.SpecialDirectories.Programs + "\Startup\Selteto Bookmarks.lnk")
         Catch ex As Exception
         End Try
-        ' Recursive, so any other files left in the Start menu folder go too. This call is not
-        ' wrapped like the others, so an exception here ends the handler before the registry entry
-        ' is removed and the close button is enabled.
-        System.IO.Directory.Delete(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office", True)
+        ' Recursive, so any other files left in the Start menu folder go too. A folder that is
+        ' already gone is passed over like the files.
+        Try
+            System.IO.Directory.Delete(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office", True)
+        Catch ex As Exception
+        End Try
         Try
             File.Delete(My.Computer.FileSystem.SpecialDirectories.Desktop + "\Selteto Word.lnk")
         Catch ex As Exception
@@ -134,8 +136,11 @@ Public Class Form2
         Catch ex As Exception
         End Try
         ' Removes the suite from the system's installed programs list. This needs write access to
-        ' the LocalMachine hive, and it throws if the key is already gone.
-        My.Computer.Registry.LocalMachine.DeleteSubKey("Software\Microsoft\Windows\CurrentVersion\Uninstall\Selteto Office")
+        ' the LocalMachine hive; a key that is already gone or cannot be removed is passed over.
+        Try
+            My.Computer.Registry.LocalMachine.DeleteSubKey("Software\Microsoft\Windows\CurrentVersion\Uninstall\Selteto Office")
+        Catch ex As Exception
+        End Try
         Label1.Text = "The uninstallation was completed."
         Label2.Text = ""
         ' Enabled only here, so the window cannot be closed through this button before removal
