@@ -18,9 +18,9 @@ Public Class CyriToTests
         IO.File.Copy(IO.Path.GetDirectoryName(GetType(CyriToTests).Assembly.Location) & "/UpdateProbe.exe", Site & "/update.exe")
     End Sub
 
-    Private Function Check(web As WebServer, version As String) As CyriToApp.Form1
+    Private Function Check(web As WebServer, version As String, Optional update As String = "update.exe") As CyriToApp.Form1
         IO.File.WriteAllText(Site & "/version.txt", version)
-        IO.File.WriteAllText(Site & "/downloadlink.txt", web.Address & "update.exe")
+        IO.File.WriteAllText(Site & "/downloadlink.txt", web.Address & update)
         CyriToApp.My.MySettings.Default("UpdateServer") = web.Address
         Dim updater As New CyriToApp.Form1
         updater.Show()
@@ -53,6 +53,12 @@ Public Class CyriToTests
         Using web As New WebServer(Site)
             ' The running program has this folder from its company name; the test runner has another.
             IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/Selteto Software")
+            ' An update that fails to download is not started.
+            Dim failing = Check(web, "5.3.0.0 ""Galil""", "missing.exe")
+            Assert.That(WaitFor(Function() failing.Opacity = 1))
+            failing.Button1.PerformClick()
+            Assert.That(WaitFor(Function() failing.IsDisposed))
+            Assert.That(IO.File.Exists(Home & "/update-args.txt"), [Is].False)
             Dim updater = Check(web, "5.3.0.0 ""Galil""")
             Assert.That(WaitFor(Function() updater.Opacity = 1))
             updater.Button1.PerformClick()

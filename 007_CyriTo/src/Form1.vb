@@ -34,6 +34,12 @@ Public Class Form1
 
     Private Sub DownloadFileCallback(ByVal sender As Object,
     ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+        ' A failed download closes the updater, as an empty version does, and nothing left from an
+        ' earlier check is read.
+        If e.Error IsNot Nothing Then
+            Me.Close()
+            Return
+        End If
         v = File.ReadAllText(Application.UserAppDataPath & "\updateversion")
 
         Dim sFileURL As String =
@@ -49,7 +55,7 @@ DownloadFileCallback1)
     End Sub
     Private Sub DownloadFileCallback1(ByVal sender As Object,
                                       ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
-        If v = "" Then
+        If v = "" Or e.Error IsNot Nothing Then
             Me.Close()
             Return
         End If
@@ -71,6 +77,10 @@ DownloadFileCallback2)
     End Sub
     Private Sub DownloadFileCallback2(ByVal sender As Object,
                                   ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+        If e.Error IsNot Nothing Then
+            Me.Close()
+            Return
+        End If
         Me.Opacity = 100
 
         Me.ShowInTaskbar = True
@@ -93,6 +103,11 @@ DownloadFileCallback2)
     End Sub
     Private Sub DownloadFileCallback3(ByVal sender As Object,
                                   ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+        ' A failed or partial download is not started.
+        If e.Error IsNot Nothing Then
+            Me.Close()
+            Return
+        End If
         Process.Start((path1 + "\Selteto Software\UPDATE.EXE"), "update=true")
         Me.Close()
     End Sub
