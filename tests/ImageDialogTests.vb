@@ -61,9 +61,11 @@ Public Class ImageDialogTests
         Using web As New WebServer(Site)
             Dim d = PhotoViewer.My.MyProject.Forms.Dialog1
             d.Show()
-            d.TextBox1.Text = web.Address & "photo.jpg"
+            d.TextBox1.Text = web.Address & "photo.jpg?v=2"
             d.Button1.PerformClick()
             Assert.That(WaitFor(Function() d.downloaded.Visible AndAlso Not d.Label2.Visible))
+            Assert.That(WaitFor(Function() IO.File.Exists(Data & "/IMAGEINFO.txt")))
+            Assert.That(IO.File.ReadAllText(Data & "/IMAGEINFO.txt"), [Is].EqualTo(Data & "/downloadimagefile.jpg"))
             Answer(Home & "/kept.jpg")
             d.Button2.PerformClick()
             Assert.That(IO.File.ReadAllBytes(Home & "/kept.jpg"), [Is].EqualTo(IO.File.ReadAllBytes(Site & "/photo.jpg")))

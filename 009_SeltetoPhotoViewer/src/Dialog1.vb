@@ -12,7 +12,10 @@ Public Class Dialog1
         downloading.Visible = True
         Try
             Button1.Enabled = False
-            imgtype = TextBox1.Text.Substring(TextBox1.Text.Length - 4, 4)
+            ' The handlers of an earlier download in this dialog are taken off, so each runs once.
+            RemoveHandler cilent.DownloadFileCompleted, AddressOf DownloadFileCallback1
+            RemoveHandler cilent.DownloadProgressChanged, AddressOf dfpc1
+            imgtype = IO.Path.GetExtension(New Uri(TextBox1.Text).AbsolutePath)
             If IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "/downloadimagefile" & imgtype) Then
                 AddHandler cilent.DownloadFileCompleted, AddressOf DownloadFileCallback1
                 AddHandler cilent.DownloadProgressChanged, AddressOf dfpc1
@@ -71,7 +74,11 @@ Public Class Dialog1
         Timer1.Stop()
         Try
             Dim fs As New IO.FileStream(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "/downloadimagefile" & imgtype, IO.FileMode.Open, IO.FileAccess.Read)
-            PictureBox1.Image = Image.FromStream(fs)
+            ' The copy needs the stream no longer once it is closed below, and the picture loaded
+            ' from the file is disposed, so the file is not held open.
+            Dim fromfile As Image = PictureBox1.Image
+            PictureBox1.Image = New Bitmap(Image.FromStream(fs))
+            fromfile.Dispose()
             If (PictureBox1.Image.Size.Height > PictureBox1.Size.Height) Then
                 PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
             Else
