@@ -27,10 +27,11 @@ Public Class ImageDialogTests
         Using web As New WebServer(Site)
             Dim d = Write.My.MyProject.Forms.Dialog12
             d.Show()
-            d.TextBox1.Text = web.Address & "picture.png"
+            d.TextBox1.Text = web.Address & "picture.png?v=2"
             d.Button1.PerformClick()
             Assert.That(d.downloading.Visible)
             Assert.That(WaitFor(Function() d.downloaded.Visible AndAlso Not d.Label2.Visible))
+            Assert.That(IO.Directory.GetFiles(Data, "*.png").Length, [Is].EqualTo(1))
             Assert.That(d.Label2.Text, Does.EndWith("100% completed"))
             Assert.That(d.downloaded.Visible)
             Dim picture = d.PictureBox1.Image

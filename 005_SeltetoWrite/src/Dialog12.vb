@@ -24,7 +24,10 @@ Public Class Dialog12
         downloading.Visible = True
         Try
             Button1.Enabled = False
-            imgtype = TextBox1.Text.Substring(TextBox1.Text.Length - 4, 4)
+            ' The handlers of an earlier download in this dialog are taken off, so each runs once.
+            RemoveHandler cilent.DownloadFileCompleted, AddressOf DownloadFileCallback1
+            RemoveHandler cilent.DownloadProgressChanged, AddressOf dfpc1
+            imgtype = IO.Path.GetExtension(New Uri(TextBox1.Text).AbsolutePath)
             ' A file left by an earlier download with the same name and extension is deleted
             ' before the new one is written.
             If File.Exists(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData + "/" + mystr + imgtype) = True Then
@@ -90,7 +93,11 @@ Public Class Dialog12
         Timer1.Stop()
         Try
             Dim fs As New System.IO.FileStream(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData + "/" + mystr + imgtype, FileMode.Open, FileAccess.Read)
-            PictureBox1.Image = Image.FromStream(fs)
+            ' The copy needs the stream no longer once it is closed below, and the picture loaded
+            ' from the file is disposed, so the file is not held open.
+            Dim fromfile As Image = PictureBox1.Image
+            PictureBox1.Image = New Bitmap(Image.FromStream(fs))
+            fromfile.Dispose()
             If PictureBox1.Image.Size.Height > PictureBox1.Size.Height Then
                 PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
             Else
@@ -128,7 +135,7 @@ Public Class Dialog12
         Dim builder As New StringBuilder
         ' Build up the builder from the character string. Append one at a time. 
         For i As Integer = 1 To 8
-            Dim c As Integer = rng.Next(0, 24)
+            Dim c As Integer = rng.Next(0, 26)
             builder.Append(chars.Substring(c, 1))
         Next
         Return builder.ToString()
