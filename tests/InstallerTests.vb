@@ -22,13 +22,13 @@ Public Class InstallerTests
     ''' Installs with the bookmarks' desktop and startup shortcuts and the word association chosen,
     ''' and nothing else, then checks what was written and that Finish ends the program.
     ''' </summary>
-    Private Sub Install(welcome As Form)
+    Private Sub Install(welcome As Form, Optional elevated As Boolean = True)
         Assume.That(Associations.Where(Function(k) Registry.ClassesRoot.OpenSubKey(k) IsNot Nothing), [Is].Empty, "file associations already set here")
         Dim pf = Home & "/Program Files"
         Dim dirs = My.Computer.FileSystem.SpecialDirectories
         ' The host grants the elevation that the script asks for: the file exists with its run bit
-        ' before the installer rewrites it.
-        WriteProbe(Data & "/CONTROLPANEL.cmd", Home & "/controlpanel-ran")
+        ' before the installer rewrites it. Else the script cannot start, as when it is declined.
+        If elevated Then WriteProbe(Data & "/CONTROLPANEL.cmd", Home & "/controlpanel-ran")
         ' A desktop account has these folders; a new HOME does not.
         IO.Directory.CreateDirectory(dirs.Desktop)
         IO.Directory.CreateDirectory(dirs.Programs & "/Startup")
@@ -82,17 +82,22 @@ Public Class InstallerTests
     End Sub
 
     <Test>
-    Public Sub Installing_5_2_writes_the_suite_and_only_the_chosen_extras()
-        Install(Install_Selteto_Office_5._2.My.MyProject.Forms.Form1)
+    Public Sub Installing_5_2_writes_the_suite_and_only_the_chosen_extras_also_when_elevation_is_declined()
+        Install(Install_Selteto_Office_5._2.My.MyProject.Forms.Form1, elevated:=False)
     End Sub
 
     <Test>
-    Public Sub The_installing_page_refuses_to_close()
+    Public Sub The_installing_page_refuses_to_close_but_not_when_Windows_shuts_down()
         Dim installing As New Install_Selteto_Office_5._2._1.Form3
         installing.Timer1.Stop()
         installing.Show()
         Dim message As String = Nothing
         Answer(seen:=Sub(box) message = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
+        Dim other As New Install_Selteto_Office_5._2.Form3
+        other.Timer1.Stop()
+        Dim shutdown As New FormClosingEventArgs(CloseReason.WindowsShutDown, False)
+        Raise(other, "OnFormClosing", shutdown)
+        Assert.That(shutdown.Cancel, [Is].False)
         installing.Close()
         Assert.That(message, [Is].EqualTo("Sorry, the form can't be closed during the installation."))
         Assert.That(installing.IsDisposed, [Is].False)

@@ -11,10 +11,12 @@ Public Class Form3
     End Sub
 
     Private Sub Form3_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Every close request is cancelled, with no exceptions, so this form never closes itself.
-        ' The end of Timer1_Tick hides it instead.
-        e.Cancel = True
-        MsgBox("Sorry, the form can't be closed during the installation.")
+        ' A close by the user is cancelled, so this form never closes itself; Windows shutting
+        ' down or the program ending still closes it. The end of Timer1_Tick hides it instead.
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            MsgBox("Sorry, the form can't be closed during the installation.")
+        End If
     End Sub
 
     Sub New()
@@ -87,12 +89,15 @@ Public Class Form3
         ' The script goes into the user's AppData folder and is started with the "runas" verb,
         ' which raises an elevation prompt. Process.Start does not wait, so the script may still
         ' be running while the shortcuts below are written. If the user declines the prompt,
-        ' Process.Start throws and none of the later steps run.
+        ' Process.Start throws, the script does not run and the later steps still do.
         IO.File.WriteAllText(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData + "/CONTROLPANEL.cmd", My.Resources.controlpanel)
         psi.FileName = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData + "/CONTROLPANEL.cmd"
         psi.WorkingDirectory = ""
         psi.Verb = "runas"
-        System.Diagnostics.Process.Start(psi)
+        Try
+            System.Diagnostics.Process.Start(psi)
+        Catch ex As ComponentModel.Win32Exception
+        End Try
 
         Dim wsh As IWshRuntimeLibrary.WshShell = New IWshRuntimeLibrary.WshShell
         Dim shortcut As IWshRuntimeLibrary.IWshShortcut
@@ -266,7 +271,7 @@ Public Class Form3
         shortcut17.IconLocation = PF + "\Selteto Office\UPDATER.exe,0"
         shortcut17.Save()
         ' The form is made invisible and dropped from the taskbar rather than closed, because
-        ' FormClosing cancels any close. It stays alive while Form4 takes over.
+        ' FormClosing cancels Close. It stays alive while Form4 takes over.
         Me.Opacity = 0
         Me.ShowInTaskbar = False
         ' Form4 is the finish step. It is shown only after every file, registry value and shortcut
