@@ -20,12 +20,15 @@ Public Class Form3
     End Sub
 
     ''' <summary>
-    ''' Every close request is cancelled, so this form is never closed. When the work is done it is
-    ''' hidden instead (opacity and taskbar).
+    ''' A close by the user is cancelled, so the user never closes this form; Windows shutting
+    ''' down or the program ending still closes it. When the work is done it is hidden instead
+    ''' (opacity and taskbar).
     ''' </summary>
     Private Sub Form3_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
-        MsgBox("Sorry, the form can't be closed during the installation.")
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            MsgBox("Sorry, the form can't be closed during the installation.")
+        End If
     End Sub
 
     Sub New()
@@ -92,6 +95,7 @@ Public Class Form3
         ' FileMode.Create truncates an existing office.ico before the icon is saved.
         Dim fs As FileStream = New FileStream(PF + "/Selteto Office/office.ico", FileMode.Create)
         OIcon.Save(fs)
+        fs.Close()
 
 
         File.WriteAllBytes(PF + "/Selteto Office/UNINSTALL.exe", My.Resources.Uninstall_Selteto_Office)
@@ -112,11 +116,14 @@ Public Class Form3
         startInfo.FileName = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData + "/CONTROLPANEL.cmd"
         startInfo.WorkingDirectory = ""
         ' With UseShellExecute set, the "runas" verb asks for elevation through UAC. If the user
-        ' declines, Process.Start throws, and that is not caught here, so none of the shortcuts,
-        ' associations or the final page below are created. The script then runs alongside the
-        ' rest of this method, which does not wait for it.
+        ' declines, Process.Start throws; the script does not run, and the shortcuts,
+        ' associations and the final page below are still made. Otherwise the script runs
+        ' alongside the rest of this method, which does not wait for it.
         startInfo.Verb = "runas"
-        Process.Start(startInfo)
+        Try
+            Process.Start(startInfo)
+        Catch ex As ComponentModel.Win32Exception
+        End Try
 
         '' Create Shortcuts
         Dim WshShell = New WshShell
@@ -313,7 +320,7 @@ Public Class Form3
         shortcutupdater.IconLocation = PF + "\Selteto Office\UPDATER.exe,0"
         shortcutupdater.Save()
 
-        ' The form is hidden rather than closed, because FormClosing cancels every close.
+        ' The form is hidden rather than closed, because FormClosing cancels Close.
         Me.Opacity = 0
         Me.ShowInTaskbar = False
         Form4.Show()
