@@ -100,104 +100,104 @@ Public Class Form3
         End Try
 
         Dim wsh As IWshRuntimeLibrary.WshShell = New IWshRuntimeLibrary.WshShell
-        Dim shortcut As IWshRuntimeLibrary.IWshShortcut
+        Dim shortcutbookmarks As IWshRuntimeLibrary.IWshShortcut
         Dim wsh1 As IWshRuntimeLibrary.WshShell = New IWshRuntimeLibrary.WshShell
         ' Shortcut Save needs the folder to exist, so it is created before the first Start menu
         ' shortcut.
         IO.Directory.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office")
-        shortcut = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office\Selteto Bookmarks.lnk")
-        shortcut.TargetPath = PF + "\Selteto Office\BOOKMARKS.exe"
+        shortcutbookmarks = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office\Selteto Bookmarks.lnk")
+        shortcutbookmarks.TargetPath = PF + "\Selteto Office\BOOKMARKS.exe"
         ' ",0" selects the first icon resource in the executable.
-        shortcut.IconLocation = PF + "\Selteto Office\BOOKMARKS.exe,0"
-        shortcut.Description = "Launch Selteto Bookmarks"
-        shortcut.Save()
-        Dim shortcut22 As IWshRuntimeLibrary.IWshShortcut
-        shortcut22 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office\Selteto Photo Viewer.lnk")
-        shortcut22.TargetPath = PF + "\Selteto Office\PV.exe"
-        shortcut22.IconLocation = PF + "\Selteto Office\PV.exe,0"
-        shortcut22.Description = "Launch Selteto Photo Viewer"
-        shortcut22.Save()
-        Dim shortcut2 As IWshRuntimeLibrary.IWshShortcut
-        shortcut2 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office\Selteto Reminder.lnk")
-        shortcut2.TargetPath = PF + "\Selteto Office\REMINDER.exe"
-        shortcut2.IconLocation = PF + "\Selteto Office\REMINDER.exe,0"
-        shortcut2.Description = "Launch Selteto Reminder"
-        shortcut2.Save()
-        Dim shortcut3 As IWshRuntimeLibrary.IWshShortcut
-        shortcut3 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office\Selteto Timetable.lnk")
-        shortcut3.TargetPath = PF + "\Selteto Office\TIMETABLE.exe"
-        shortcut3.IconLocation = PF + "\Selteto Office\TIMETABLE.exe,0"
-        shortcut3.Description = "Launch Selteto Timetable"
-        shortcut3.Save()
-        Dim shortcut4 As IWshRuntimeLibrary.IWshShortcut
-        shortcut4 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office\Selteto Word.lnk")
+        shortcutbookmarks.IconLocation = PF + "\Selteto Office\BOOKMARKS.exe,0"
+        shortcutbookmarks.Description = "Launch Selteto Bookmarks"
+        shortcutbookmarks.Save()
+        Dim shortcutphotoviewer As IWshRuntimeLibrary.IWshShortcut
+        shortcutphotoviewer = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office\Selteto Photo Viewer.lnk")
+        shortcutphotoviewer.TargetPath = PF + "\Selteto Office\PV.exe"
+        shortcutphotoviewer.IconLocation = PF + "\Selteto Office\PV.exe,0"
+        shortcutphotoviewer.Description = "Launch Selteto Photo Viewer"
+        shortcutphotoviewer.Save()
+        Dim shortcutreminder As IWshRuntimeLibrary.IWshShortcut
+        shortcutreminder = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office\Selteto Reminder.lnk")
+        shortcutreminder.TargetPath = PF + "\Selteto Office\REMINDER.exe"
+        shortcutreminder.IconLocation = PF + "\Selteto Office\REMINDER.exe,0"
+        shortcutreminder.Description = "Launch Selteto Reminder"
+        shortcutreminder.Save()
+        Dim shortcuttimetable As IWshRuntimeLibrary.IWshShortcut
+        shortcuttimetable = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office\Selteto Timetable.lnk")
+        shortcuttimetable.TargetPath = PF + "\Selteto Office\TIMETABLE.exe"
+        shortcuttimetable.IconLocation = PF + "\Selteto Office\TIMETABLE.exe,0"
+        shortcuttimetable.Description = "Launch Selteto Timetable"
+        shortcuttimetable.Save()
+        Dim shortcutword As IWshRuntimeLibrary.IWshShortcut
+        shortcutword = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office\Selteto Word.lnk")
         ' Windows paths are not case-sensitive, so Word.exe resolves to the WORD.exe written
         ' above.
-        shortcut4.TargetPath = PF + "\Selteto Office\Word.exe"
-        shortcut4.IconLocation = PF + "\Selteto Office\Word.exe,0"
-        shortcut4.Description = "Launch Selteto Word"
-        shortcut4.Save()
-        Dim shortcut5 As IWshRuntimeLibrary.IWshShortcut
-        shortcut5 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office\Selteto Calendar.lnk")
-        shortcut5.TargetPath = PF + "\Selteto Office\CALENDAR.exe"
-        shortcut5.IconLocation = PF + "\Selteto Office\CALENDAR.exe,0"
-        shortcut5.Description = "Launch Selteto Calendar"
-        shortcut5.Save()
-        Dim shortcut6 As IWshRuntimeLibrary.IWshShortcut
-        shortcut6 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office\Uninstall Selteto Office.lnk")
-        shortcut6.TargetPath = PF + "\Selteto Office\UNINSTALL.exe"
-        shortcut6.IconLocation = PF + "\Selteto Office\UNINSTALL.exe,0"
-        shortcut6.Description = "Uninstall Selteto Office"
-        shortcut6.Save()
+        shortcutword.TargetPath = PF + "\Selteto Office\Word.exe"
+        shortcutword.IconLocation = PF + "\Selteto Office\Word.exe,0"
+        shortcutword.Description = "Launch Selteto Word"
+        shortcutword.Save()
+        Dim shortcutcalendar As IWshRuntimeLibrary.IWshShortcut
+        shortcutcalendar = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office\Selteto Calendar.lnk")
+        shortcutcalendar.TargetPath = PF + "\Selteto Office\CALENDAR.exe"
+        shortcutcalendar.IconLocation = PF + "\Selteto Office\CALENDAR.exe,0"
+        shortcutcalendar.Description = "Launch Selteto Calendar"
+        shortcutcalendar.Save()
+        Dim shortcutuninstall As IWshRuntimeLibrary.IWshShortcut
+        shortcutuninstall = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office\Uninstall Selteto Office.lnk")
+        shortcutuninstall.TargetPath = PF + "\Selteto Office\UNINSTALL.exe"
+        shortcutuninstall.IconLocation = PF + "\Selteto Office\UNINSTALL.exe,0"
+        shortcutuninstall.Description = "Uninstall Selteto Office"
+        shortcutuninstall.Save()
         ' Each desktop shortcut is created only when its installinfo flag is True. The Start menu
         ' shortcuts above are always created.
         If installinfo.bookmarkdesktop = True Then
-            Dim shortcut9 As IWshRuntimeLibrary.IWshShortcut
-            shortcut9 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Desktop + "\Selteto Bookmarks.lnk")
-            shortcut9.TargetPath = PF + "\Selteto Office\BOOKMARKS.exe"
-            shortcut9.IconLocation = PF + "\Selteto Office\BOOKMARKS.exe,0"
-            shortcut9.Description = "Launch Selteto Bookmarks"
-            shortcut9.Save()
+            Dim shortcutbookmarksdesktop As IWshRuntimeLibrary.IWshShortcut
+            shortcutbookmarksdesktop = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Desktop + "\Selteto Bookmarks.lnk")
+            shortcutbookmarksdesktop.TargetPath = PF + "\Selteto Office\BOOKMARKS.exe"
+            shortcutbookmarksdesktop.IconLocation = PF + "\Selteto Office\BOOKMARKS.exe,0"
+            shortcutbookmarksdesktop.Description = "Launch Selteto Bookmarks"
+            shortcutbookmarksdesktop.Save()
         End If
         If installinfo.photoviewerdesktop = True Then
-            Dim shortcut7 As IWshRuntimeLibrary.IWshShortcut
-            shortcut7 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Desktop + "\Selteto Photo Viewer.lnk")
-            shortcut7.TargetPath = PF + "\Selteto Office\PV.exe"
-            shortcut7.IconLocation = PF + "\Selteto Office\PV.exe,0"
-            shortcut7.Description = "Launch Selteto Photo Viewer"
-            shortcut7.Save()
+            Dim shortcutphotoviewerdesktop As IWshRuntimeLibrary.IWshShortcut
+            shortcutphotoviewerdesktop = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Desktop + "\Selteto Photo Viewer.lnk")
+            shortcutphotoviewerdesktop.TargetPath = PF + "\Selteto Office\PV.exe"
+            shortcutphotoviewerdesktop.IconLocation = PF + "\Selteto Office\PV.exe,0"
+            shortcutphotoviewerdesktop.Description = "Launch Selteto Photo Viewer"
+            shortcutphotoviewerdesktop.Save()
         End If
         If installinfo.reminderdesktop = True Then
-            Dim shortcut8 As IWshRuntimeLibrary.IWshShortcut
-            shortcut8 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Desktop + "\Selteto Reminder.lnk")
-            shortcut8.TargetPath = PF + "\Selteto Office\REMINDER.exe"
-            shortcut8.IconLocation = PF + "\Selteto Office\REMINDER.exe,0"
-            shortcut8.Description = "Launch Selteto Reminder"
-            shortcut8.Save()
+            Dim shortcutreminderdesktop As IWshRuntimeLibrary.IWshShortcut
+            shortcutreminderdesktop = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Desktop + "\Selteto Reminder.lnk")
+            shortcutreminderdesktop.TargetPath = PF + "\Selteto Office\REMINDER.exe"
+            shortcutreminderdesktop.IconLocation = PF + "\Selteto Office\REMINDER.exe,0"
+            shortcutreminderdesktop.Description = "Launch Selteto Reminder"
+            shortcutreminderdesktop.Save()
         End If
         If installinfo.timetabledesktop = True Then
-            Dim shortcut10 As IWshRuntimeLibrary.IWshShortcut
-            shortcut10 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Desktop + "\Selteto Timetable.lnk")
-            shortcut10.TargetPath = PF + "\Selteto Office\TIMETABLE.exe"
-            shortcut10.IconLocation = PF + "\Selteto Office\TIMETABLE.exe,0"
-            shortcut10.Description = "Launch Selteto Timetable"
-            shortcut10.Save()
+            Dim shortcuttimetabledesktop As IWshRuntimeLibrary.IWshShortcut
+            shortcuttimetabledesktop = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Desktop + "\Selteto Timetable.lnk")
+            shortcuttimetabledesktop.TargetPath = PF + "\Selteto Office\TIMETABLE.exe"
+            shortcuttimetabledesktop.IconLocation = PF + "\Selteto Office\TIMETABLE.exe,0"
+            shortcuttimetabledesktop.Description = "Launch Selteto Timetable"
+            shortcuttimetabledesktop.Save()
         End If
         If installinfo.worddesktop = True Then
-            Dim shortcut11 As IWshRuntimeLibrary.IWshShortcut
-            shortcut11 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Desktop + "\Selteto Word.lnk")
-            shortcut11.TargetPath = PF + "\Selteto Office\Word.exe"
-            shortcut11.IconLocation = PF + "\Selteto Office\Word.exe,0"
-            shortcut11.Description = "Launch Selteto Word"
-            shortcut11.Save()
+            Dim shortcutworddesktop As IWshRuntimeLibrary.IWshShortcut
+            shortcutworddesktop = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Desktop + "\Selteto Word.lnk")
+            shortcutworddesktop.TargetPath = PF + "\Selteto Office\Word.exe"
+            shortcutworddesktop.IconLocation = PF + "\Selteto Office\Word.exe,0"
+            shortcutworddesktop.Description = "Launch Selteto Word"
+            shortcutworddesktop.Save()
         End If
         If installinfo.calendardesktop = True Then
-            Dim shortcut12 As IWshRuntimeLibrary.IWshShortcut
-            shortcut12 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Desktop + "\Selteto Calendar.lnk")
-            shortcut12.TargetPath = PF + "\Selteto Office\CALENDAR.exe"
-            shortcut12.IconLocation = PF + "\Selteto Office\CALENDAR.exe,0"
-            shortcut12.Description = "Launch Selteto Calendar"
-            shortcut12.Save()
+            Dim shortcutcalendardesktop As IWshRuntimeLibrary.IWshShortcut
+            shortcutcalendardesktop = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Desktop + "\Selteto Calendar.lnk")
+            shortcutcalendardesktop.TargetPath = PF + "\Selteto Office\CALENDAR.exe"
+            shortcutcalendardesktop.IconLocation = PF + "\Selteto Office\CALENDAR.exe,0"
+            shortcutcalendardesktop.Description = "Launch Selteto Calendar"
+            shortcutcalendardesktop.Save()
         End If
         ' .rtf and .txt both map to the "Rich Text File" ProgID, so both open through the same
         ' command key. The second SetValue writes the same value again. "%l" passes the file's
@@ -231,45 +231,45 @@ Public Class Form3
         ' Startup shortcuts live in the Startup folder under the user's Start menu Programs
         ' folder, so they run at that user's logon.
         If installinfo.calendarstartup = True Then
-            Dim shortcut13 As IWshRuntimeLibrary.IWshShortcut
-            shortcut13 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Startup\Selteto Calendar.lnk")
-            shortcut13.TargetPath = PF + "\Selteto Office\CALENDARSTARTUP.exe"
+            Dim shortcutcalendarstartup As IWshRuntimeLibrary.IWshShortcut
+            shortcutcalendarstartup = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Startup\Selteto Calendar.lnk")
+            shortcutcalendarstartup.TargetPath = PF + "\Selteto Office\CALENDARSTARTUP.exe"
             ' The calendar startup entry runs CALENDARSTARTUP.exe but borrows the icon from
             ' CALENDAR.exe.
-            shortcut13.IconLocation = PF + "\Selteto Office\CALENDAR.exe,0"
-            shortcut13.Save()
+            shortcutcalendarstartup.IconLocation = PF + "\Selteto Office\CALENDAR.exe,0"
+            shortcutcalendarstartup.Save()
         End If
         If installinfo.bookmarkstartup = True Then
-            Dim shortcut14 As IWshRuntimeLibrary.IWshShortcut
-            shortcut14 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Startup\Selteto Bookmarks.lnk")
-            shortcut14.TargetPath = PF + "\Selteto Office\BOOKMARKS.exe"
-            shortcut14.IconLocation = PF + "\Selteto Office\BOOKMARKS.exe,0"
+            Dim shortcutbookmarksstartup As IWshRuntimeLibrary.IWshShortcut
+            shortcutbookmarksstartup = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Startup\Selteto Bookmarks.lnk")
+            shortcutbookmarksstartup.TargetPath = PF + "\Selteto Office\BOOKMARKS.exe"
+            shortcutbookmarksstartup.IconLocation = PF + "\Selteto Office\BOOKMARKS.exe,0"
             ' Bookmarks and Reminder use their normal executables in startup mode, told apart only
             ' by these argument strings. Each string must match exactly what its app checks for.
-            shortcut14.Arguments = "startup=true"
-            shortcut14.Save()
+            shortcutbookmarksstartup.Arguments = "startup=true"
+            shortcutbookmarksstartup.Save()
         End If
         If installinfo.timetablestartup = True Then
-            Dim shortcut15 As IWshRuntimeLibrary.IWshShortcut
-            shortcut15 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Startup\Selteto Timetable.lnk")
-            shortcut15.TargetPath = PF + "\Selteto Office\TIMETABLESTARTUP.exe"
-            shortcut15.IconLocation = PF + "\Selteto Office\TIMETABLESTARTUP.exe,0"
-            shortcut15.Save()
+            Dim shortcuttimetablestartup As IWshRuntimeLibrary.IWshShortcut
+            shortcuttimetablestartup = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Startup\Selteto Timetable.lnk")
+            shortcuttimetablestartup.TargetPath = PF + "\Selteto Office\TIMETABLESTARTUP.exe"
+            shortcuttimetablestartup.IconLocation = PF + "\Selteto Office\TIMETABLESTARTUP.exe,0"
+            shortcuttimetablestartup.Save()
         End If
         If installinfo.reminderstartup = True Then
-            Dim shortcut16 As IWshRuntimeLibrary.IWshShortcut
-            shortcut16 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Startup\Selteto Reminder.lnk")
-            shortcut16.TargetPath = PF + "\Selteto Office\REMINDER.exe"
-            shortcut16.IconLocation = PF + "\Selteto Office\REMINDER.exe,0"
-            shortcut16.Arguments = "Startup"
-            shortcut16.Save()
+            Dim shortcutreminderstartup As IWshRuntimeLibrary.IWshShortcut
+            shortcutreminderstartup = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Startup\Selteto Reminder.lnk")
+            shortcutreminderstartup.TargetPath = PF + "\Selteto Office\REMINDER.exe"
+            shortcutreminderstartup.IconLocation = PF + "\Selteto Office\REMINDER.exe,0"
+            shortcutreminderstartup.Arguments = "Startup"
+            shortcutreminderstartup.Save()
         End If
         ' The updater startup shortcut is always created, whatever the user chose.
-        Dim shortcut17 As IWshRuntimeLibrary.IWshShortcut
-        shortcut17 = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Startup\CyriTo.lnk")
-        shortcut17.TargetPath = PF + "\Selteto Office\UPDATER.exe"
-        shortcut17.IconLocation = PF + "\Selteto Office\UPDATER.exe,0"
-        shortcut17.Save()
+        Dim shortcutupdater As IWshRuntimeLibrary.IWshShortcut
+        shortcutupdater = wsh.CreateShortcut(My.Computer.FileSystem.SpecialDirectories.Programs + "\Startup\CyriTo.lnk")
+        shortcutupdater.TargetPath = PF + "\Selteto Office\UPDATER.exe"
+        shortcutupdater.IconLocation = PF + "\Selteto Office\UPDATER.exe,0"
+        shortcutupdater.Save()
         ' The form is made invisible and dropped from the taskbar rather than closed, because
         ' FormClosing cancels Close. It stays alive while Form4 takes over.
         Me.Opacity = 0
