@@ -245,31 +245,31 @@ Public Class Form3
         ' command. "%l" is the long path of the opened file, in quotes so spaces in its name
         ' survive.
         If installinfo.wordassoc Then
-            My.Computer.Registry.ClassesRoot.CreateSubKey(".rtf").SetValue("", "Rich Text File", Microsoft.Win32.RegistryValueKind.[String])
-            My.Computer.Registry.ClassesRoot.CreateSubKey("Rich Text File\shell\open\command").SetValue("", PF + "\Selteto Office\Word.exe" + " " + """" + "%l" + """" + " ", Microsoft.Win32.RegistryValueKind.[String])
-            My.Computer.Registry.ClassesRoot.CreateSubKey(".txt").SetValue("", "Rich Text File", Microsoft.Win32.RegistryValueKind.[String])
-            My.Computer.Registry.ClassesRoot.CreateSubKey("Rich Text File\shell\open\command").SetValue("", PF + "\Selteto Office\Word.exe" + " " + """" + "%l" + """" + " ", Microsoft.Win32.RegistryValueKind.[String])
+            My.Computer.Registry.ClassesRoot.CreateSubKey(".rtf").SetValue("", "Rich Text File", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("Rich Text File\shell\open\command").SetValue("", PF + "\Selteto Office\Word.exe ""%l"" ", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey(".txt").SetValue("", "Rich Text File", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("Rich Text File\shell\open\command").SetValue("", PF + "\Selteto Office\Word.exe ""%l"" ", Microsoft.Win32.RegistryValueKind.String)
         End If
 
         ' Each extension's default value names a ProgID, and that ProgID's shell\open\command
         ' starts PV.exe with the quoted file path.
         If installinfo.photoviewerassoc = True Then
-            My.Computer.Registry.ClassesRoot.CreateSubKey(".jpg").SetValue("", "JPG Image File", Microsoft.Win32.RegistryValueKind.[String])
-            My.Computer.Registry.ClassesRoot.CreateSubKey("JPG Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe" + " " + """" + "%l" + """" + " ", Microsoft.Win32.RegistryValueKind.[String])
-            My.Computer.Registry.ClassesRoot.CreateSubKey(".jpe").SetValue("", "JPG Image File", Microsoft.Win32.RegistryValueKind.[String])
-            My.Computer.Registry.ClassesRoot.CreateSubKey("JPE Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe" + " " + """" + "%l" + """" + " ", Microsoft.Win32.RegistryValueKind.[String])
-            My.Computer.Registry.ClassesRoot.CreateSubKey(".jpeg").SetValue("", "JPG Image File", Microsoft.Win32.RegistryValueKind.[String])
-            My.Computer.Registry.ClassesRoot.CreateSubKey("JPEG Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe" + " " + """" + "%l" + """" + " ", Microsoft.Win32.RegistryValueKind.[String])
-            My.Computer.Registry.ClassesRoot.CreateSubKey(".png").SetValue("", "PNG Image File", Microsoft.Win32.RegistryValueKind.[String])
-            My.Computer.Registry.ClassesRoot.CreateSubKey("PNG Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe" + " " + """" + "%l" + """" + " ", Microsoft.Win32.RegistryValueKind.[String])
-            My.Computer.Registry.ClassesRoot.CreateSubKey(".gif").SetValue("", "GIF Image File", Microsoft.Win32.RegistryValueKind.[String])
-            My.Computer.Registry.ClassesRoot.CreateSubKey("GIF Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe" + " " + """" + "%l" + """" + " ", Microsoft.Win32.RegistryValueKind.[String])
-            My.Computer.Registry.ClassesRoot.CreateSubKey(".tif").SetValue("", "TIF Image File", Microsoft.Win32.RegistryValueKind.[String])
-            My.Computer.Registry.ClassesRoot.CreateSubKey("TIF Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe" + " " + """" + "%l" + """" + " ", Microsoft.Win32.RegistryValueKind.[String])
-            My.Computer.Registry.ClassesRoot.CreateSubKey(".tiff").SetValue("", "TIFF Image File", Microsoft.Win32.RegistryValueKind.[String])
-            My.Computer.Registry.ClassesRoot.CreateSubKey("TIFF Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe" + " " + """" + "%l" + """" + " ", Microsoft.Win32.RegistryValueKind.[String])
-            My.Computer.Registry.ClassesRoot.CreateSubKey(".svg").SetValue("", "GIF Image File", Microsoft.Win32.RegistryValueKind.[String])
-            My.Computer.Registry.ClassesRoot.CreateSubKey("SVG Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe" + " " + """" + "%l" + """" + " ", Microsoft.Win32.RegistryValueKind.[String])
+            My.Computer.Registry.ClassesRoot.CreateSubKey(".jpg").SetValue("", "JPG Image File", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("JPG Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe ""%l"" ", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey(".jpe").SetValue("", "JPG Image File", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("JPE Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe ""%l"" ", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey(".jpeg").SetValue("", "JPG Image File", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("JPEG Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe ""%l"" ", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey(".png").SetValue("", "PNG Image File", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("PNG Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe ""%l"" ", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey(".gif").SetValue("", "GIF Image File", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("GIF Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe ""%l"" ", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey(".tif").SetValue("", "TIF Image File", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("TIF Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe ""%l"" ", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey(".tiff").SetValue("", "TIFF Image File", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("TIFF Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe ""%l"" ", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey(".svg").SetValue("", "GIF Image File", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("SVG Image File\shell\open\command").SetValue("", PF + "\Selteto Office\PV.exe ""%l"" ", Microsoft.Win32.RegistryValueKind.String)
         End If
 
         ' Shortcuts under Programs\Startup run at this user's logon. Calendar and timetable start
