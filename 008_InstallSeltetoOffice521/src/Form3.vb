@@ -134,7 +134,6 @@ Public Class Form3
         Dim shortcutword As WshShortcut
         Dim shortcutcalendar As WshShortcut
         Dim shortcutuninstall As WshShortcut
-        Dim sh3 = New WshShell
 
 
 

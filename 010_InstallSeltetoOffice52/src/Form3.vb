@@ -101,7 +101,6 @@ Public Class Form3
 
         Dim wsh As IWshRuntimeLibrary.WshShell = New IWshRuntimeLibrary.WshShell
         Dim shortcutbookmarks As IWshRuntimeLibrary.IWshShortcut
-        Dim wsh1 As IWshRuntimeLibrary.WshShell = New IWshRuntimeLibrary.WshShell
         ' Shortcut Save needs the folder to exist, so it is created before the first Start menu
         ' shortcut.
         IO.Directory.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.Programs + "\Selteto Office")
