@@ -26,9 +26,7 @@ Public Class Form4
         If path = "" Then
             path = webpath
         Else
-            Dim path1 As String
-            path1 = IO.Path.GetFileNameWithoutExtension(path)
-            name1.Text = path1
+            name1.Text = IO.Path.GetFileNameWithoutExtension(path)
             Label2.Visible = True
         End If
 
