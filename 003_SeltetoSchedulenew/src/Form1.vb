@@ -95,7 +95,6 @@ Public Class Form1
 
         Dim appdata As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
         Try
-            appdata = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
             RichTextBox3.Text = ""
             ' selectedday is Nothing until a day is clicked; VB concatenates it as an empty
             ' string.
