@@ -59,10 +59,6 @@ DownloadFileCallback1)
             Me.Close()
             Return
         End If
-        If v = "" Then
-            Me.Close()
-            Return
-        End If
         If v.Contains("5.2.1.0 ""Kinneret""") Then
             Me.Close()
         Else
