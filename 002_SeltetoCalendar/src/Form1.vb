@@ -147,9 +147,8 @@ Public Class Form1
         Dim SB As New System.Text.StringBuilder
 
         For i As Integer = 1 To 8
-            ' The upper bound of Random.Next is exclusive, so indices 0 to 25 cover all 26
-            ' letters.
-            Dim Idx As Integer = R.Next(0, 26)
+            ' The upper bound of Random.Next is exclusive, so every letter can be picked.
+            Dim Idx As Integer = R.Next(0, S.Length)
             SB.Append(S.Substring(Idx, 1))
         Next
         Return SB.ToString
@@ -162,7 +161,7 @@ Public Class Form1
 
         For i As Integer = 1 To 6
             ' Indices 0 to 9 cover all ten digits.
-            Dim Idx As Integer = R.Next(0, 10)
+            Dim Idx As Integer = R.Next(0, S.Length)
             SB.Append(S.Substring(Idx, 1))
         Next
         Return SB.ToString

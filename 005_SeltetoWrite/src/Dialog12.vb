@@ -135,7 +135,7 @@ Public Class Dialog12
         Dim builder As New StringBuilder
         ' Build up the builder from the character string. Append one at a time. 
         For i As Integer = 1 To 8
-            Dim c As Integer = rng.Next(0, 26)
+            Dim c As Integer = rng.Next(0, chars.Length)
             builder.Append(chars.Substring(c, 1))
         Next
         Return builder.ToString()
