@@ -7,9 +7,7 @@ Public Class Form1
     Dim basiccnt As String = "{\rtf1\fbidis\ansi\ansicpg1255\deff0\deflang1037{\fonttbl{\f0\fnil\fcharset0 Segoe UI Light;}{\f1\fnil Segoe UI Light;}}" & vbCrLf & "\viewkind4\uc1\trowd\cellx2110\cellx4220\cellx6330\pard\intbl\ltrpar\lang1033\f0\fs24 When\lang1037\f1\cell\lang1033\f0 At\lang1037\f1\cell\lang1033\f0 What\lang1037\f1\cell\row" & vbCrLf & "\intbl\cell\cell\cell\row" & vbCrLf & "\intbl\cell\cell\cell\row" & vbCrLf & "\intbl\cell\cell\cell\row" & vbCrLf & "\intbl\cell\cell\cell\row" & vbCrLf & "\intbl\cell\cell\cell\row" & vbCrLf & "\intbl\cell\cell\cell\row" & vbCrLf & "\intbl\cell\cell\cell\row" & vbCrLf & "\intbl\cell\cell\cell\row" & vbCrLf & "\intbl\cell\cell\cell\row" & vbCrLf & "\intbl\cell\cell\cell\row" & vbCrLf & "\pard\ltrpar\f0\par" & vbCrLf & "}" & vbCrLf
 
     Private Sub LinkLabel10_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
-        ' This literal repeats basiccnt and must change with it, or the comparison stops matching
-        ' a blank day.
-        If RichTextBox1.Rtf = "{\rtf1\fbidis\ansi\ansicpg1255\deff0\deflang1037{\fonttbl{\f0\fnil\fcharset0 Segoe UI Light;}{\f1\fnil Segoe UI Light;}}" & vbCrLf & "\viewkind4\uc1\trowd\cellx2110\cellx4220\cellx6330\pard\intbl\ltrpar\lang1033\f0\fs24 When\lang1037\f1\cell\lang1033\f0 At\lang1037\f1\cell\lang1033\f0 What\lang1037\f1\cell\row" & vbCrLf & "\intbl\cell\cell\cell\row" & vbCrLf & "\intbl\cell\cell\cell\row" & vbCrLf & "\intbl\cell\cell\cell\row" & vbCrLf & "\intbl\cell\cell\cell\row" & vbCrLf & "\intbl\cell\cell\cell\row" & vbCrLf & "\intbl\cell\cell\cell\row" & vbCrLf & "\intbl\cell\cell\cell\row" & vbCrLf & "\intbl\cell\cell\cell\row" & vbCrLf & "\intbl\cell\cell\cell\row" & vbCrLf & "\intbl\cell\cell\cell\row" & vbCrLf & "\pard\ltrpar\f0\par" & vbCrLf & "}" & vbCrLf Then
+        If RichTextBox1.Rtf = basiccnt Then
             Dialog1.Show()
         End If
     End Sub
