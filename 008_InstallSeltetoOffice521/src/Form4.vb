@@ -1,5 +1,5 @@
 ''' <summary>
-''' FINISH, shown by Form3 when the installation is done. Form3 refuses every close, so Finish
+''' FINISH, shown by Form3 when the installation is done. Form3 refuses a close by the user, so Finish
 ''' ends the program by closing the hidden main form.
 ''' </summary>
 Public Class Form4
